@@ -1,0 +1,3 @@
+Public Class FrmCaptureWindow
+
+End Class
