@@ -3,6 +3,8 @@ Public Class FrmMainScreen
         ' Hidden so its own frame stays out of the capture, while its Bounds still mark the area
         ' to copy.
         FrmCaptureWindow.Hide()
+        Application.DoEvents()
+        Threading.Thread.Sleep(1000)
         Dim loc As Rectangle = FrmCaptureWindow.Bounds
         ' The bitmap takes this form's size, not the area's, so any part of the area larger than
         ' this window is cut off.
@@ -10,7 +12,6 @@ Public Class FrmMainScreen
         Dim graph As Graphics = Graphics.FromImage(bitmap)
         graph.CopyFromScreen(loc.X, loc.Y, 0, 0, loc.Size, CopyPixelOperation.SourceCopy)
         PictureBox1.Image = bitmap
-        Threading.Thread.Sleep(1000)
         FrmCaptureWindow.Show()
     End Sub
 
