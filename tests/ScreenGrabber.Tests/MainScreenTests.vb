@@ -93,6 +93,7 @@ Public Class MainScreenTests
             Assert.True(Area.Visible)
         End Using
     End Sub
+
     ' The dialog opens in the current folder the first time, and in the last one used after that.
     Private Sub SaveThroughDialog()
         ' The dialog takes the keyboard only once it has the focus.
