@@ -27,11 +27,11 @@ Public Class FrmMainScreen
             dialog.FileName = fileName
             dialog.Filter = "png|*.png"
             If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ' Before any capture, Image is Nothing and this save ends in the silent Catch.
+                ' Before any capture, Image is Nothing and this save ends in the Catch.
                 PictureBox1.Image.Save(dialog.FileName, Imaging.ImageFormat.Png)
             End If
         Catch ex As Exception
-            'Do nothing
+            MessageBox.Show(ex.Message, "Image not saved", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

@@ -97,20 +97,23 @@ Public Class MainScreenTests
     ' The dialog opens in the current folder the first time, and in the last one used after that.
     Private Sub SaveThroughDialog()
         ' The dialog takes the keyboard only once it has the focus.
-        Dim enter = Shell("timeout 30 xdotool search --sync --onlyvisible --name '^Save File$' windowfocus --sync %1 key --window %1 Return")
+        Dim enter = Shell("timeout 30 xdotool search --sync --onlyvisible --name '^Save File$' windowfocus --sync %1 && xdotool key Return")
         Main.btnSave.PerformClick()
         enter.WaitForExit()
         Assert.Equal(0, enter.ExitCode)
     End Sub
 
     <Fact>
-    Public Sub SaveWritesTheShotAsPngAndNothingBeforeAShot()
+    Public Sub SaveWritesTheShotAsPngAndSaysWhenThereIsNoShot()
         Dim folder = Path.Combine(Path.GetTempPath(), "ScreenGrabber.Tests")
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
 
+        Dim message = Shell("timeout 30 xdotool search --sync --onlyvisible --name '^Image not saved$' windowfocus --sync %1 && xdotool key Return")
         SaveThroughDialog()
+        message.WaitForExit()
+        Assert.Equal(0, message.ExitCode)
         Assert.Empty(Directory.GetFiles(folder))
 
         Main.btnShoot.PerformClick()
