@@ -11,6 +11,8 @@ Public Class FrmMainScreen
         Dim bitmap As New Bitmap(Bounds.Width, Bounds.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
         Dim graph As Graphics = Graphics.FromImage(bitmap)
         graph.CopyFromScreen(loc.X, loc.Y, 0, 0, loc.Size, CopyPixelOperation.SourceCopy)
+        graph.Dispose()
+        PictureBox1.Image?.Dispose()
         PictureBox1.Image = bitmap
         FrmCaptureWindow.Show()
     End Sub
@@ -33,6 +35,7 @@ Public Class FrmMainScreen
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Image not saved", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        dialog.Dispose()
     End Sub
 
     Private Sub btnArea_Click(sender As Object, e As EventArgs) Handles btnArea.Click
