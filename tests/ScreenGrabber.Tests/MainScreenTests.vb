@@ -94,10 +94,14 @@ Public Class MainScreenTests
         End Using
     End Sub
 
+    ' The window takes the keyboard only once it has the focus.
+    Private Shared Function PressReturnIn(window As String) As Process
+        Return Shell("timeout 30 xdotool search --sync --onlyvisible --name '^" & window & "$' windowfocus --sync %1 && xdotool key Return")
+    End Function
+
     ' The dialog opens in the current folder the first time, and in the last one used after that.
     Private Sub SaveThroughDialog()
-        ' The dialog takes the keyboard only once it has the focus.
-        Dim enter = Shell("timeout 30 xdotool search --sync --onlyvisible --name '^Save File$' windowfocus --sync %1 && xdotool key Return")
+        Dim enter = PressReturnIn("Save File")
         Main.btnSave.PerformClick()
         enter.WaitForExit()
         Assert.Equal(0, enter.ExitCode)
@@ -110,7 +114,7 @@ Public Class MainScreenTests
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
 
-        Dim message = Shell("timeout 30 xdotool search --sync --onlyvisible --name '^Image not saved$' windowfocus --sync %1 && xdotool key Return")
+        Dim message = PressReturnIn("Image not saved")
         SaveThroughDialog()
         message.WaitForExit()
         Assert.Equal(0, message.ExitCode)
