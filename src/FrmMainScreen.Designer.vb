@@ -29,7 +29,7 @@ Partial Class FrmMainScreen
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.btnArea = New System.Windows.Forms.Button()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnReset = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -115,19 +115,19 @@ Partial Class FrmMainScreen
         Me.PictureBox1.TabIndex = 3
         Me.PictureBox1.TabStop = False
         '
-        'Button1
+        'btnReset
         '
-        Me.Button1.BackColor = System.Drawing.Color.Transparent
-        Me.Button1.FlatAppearance.BorderSize = 0
-        Me.Button1.FlatAppearance.CheckedBackColor = System.Drawing.Color.Transparent
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
-        Me.Button1.Location = New System.Drawing.Point(14, 208)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(45, 45)
-        Me.Button1.TabIndex = 4
-        Me.ToolTip1.SetToolTip(Me.Button1, "Reset everything.")
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.btnReset.BackColor = System.Drawing.Color.Transparent
+        Me.btnReset.FlatAppearance.BorderSize = 0
+        Me.btnReset.FlatAppearance.CheckedBackColor = System.Drawing.Color.Transparent
+        Me.btnReset.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnReset.Image = CType(resources.GetObject("btnReset.Image"), System.Drawing.Image)
+        Me.btnReset.Location = New System.Drawing.Point(14, 208)
+        Me.btnReset.Name = "btnReset"
+        Me.btnReset.Size = New System.Drawing.Size(45, 45)
+        Me.btnReset.TabIndex = 4
+        Me.ToolTip1.SetToolTip(Me.btnReset, "Reset everything.")
+        Me.btnReset.UseVisualStyleBackColor = False
         '
         'ToolTip1
         '
@@ -224,7 +224,7 @@ Partial Class FrmMainScreen
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(334, 271)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnReset)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.btnArea)
         Me.Controls.Add(Me.btnSave)
@@ -248,7 +248,7 @@ Partial Class FrmMainScreen
     Friend WithEvents btnArea As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnReset As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -42,7 +42,7 @@ Public Class FrmMainScreen
         FrmCaptureWindow.Show()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
         PictureBox1.Image = Nothing
         FrmCaptureWindow.Hide()
         ' These match MinimumSize, so the form shrinks to its smallest allowed size.
