@@ -37,13 +37,13 @@ Partial Class FrmMainScreen
         Me.AOTToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AOTOnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AOTOffToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NormalToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StretchImageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AutoSizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CentreImageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ZoomToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.QuitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
@@ -138,7 +138,7 @@ Partial Class FrmMainScreen
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.AboutToolStripMenuItem, Me.AOTToolStripMenuItem, Me.QuitToolStripMenuItem, Me.QuitToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.AboutToolStripMenuItem, Me.AOTToolStripMenuItem, Me.ImageToolStripMenuItem, Me.QuitToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(334, 24)
@@ -176,12 +176,12 @@ Partial Class FrmMainScreen
         Me.AOTOffToolStripMenuItem.Size = New System.Drawing.Size(175, 22)
         Me.AOTOffToolStripMenuItem.Text = "AOT = Off"
         '
-        'QuitToolStripMenuItem
+        'ImageToolStripMenuItem
         '
-        Me.QuitToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NormalToolStripMenuItem, Me.StretchImageToolStripMenuItem, Me.AutoSizeToolStripMenuItem, Me.CentreImageToolStripMenuItem, Me.ZoomToolStripMenuItem})
-        Me.QuitToolStripMenuItem.Name = "QuitToolStripMenuItem"
-        Me.QuitToolStripMenuItem.Size = New System.Drawing.Size(52, 20)
-        Me.QuitToolStripMenuItem.Text = "Image"
+        Me.ImageToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NormalToolStripMenuItem, Me.StretchImageToolStripMenuItem, Me.AutoSizeToolStripMenuItem, Me.CentreImageToolStripMenuItem, Me.ZoomToolStripMenuItem})
+        Me.ImageToolStripMenuItem.Name = "ImageToolStripMenuItem"
+        Me.ImageToolStripMenuItem.Size = New System.Drawing.Size(52, 20)
+        Me.ImageToolStripMenuItem.Text = "Image"
         '
         'NormalToolStripMenuItem
         '
@@ -213,11 +213,11 @@ Partial Class FrmMainScreen
         Me.ZoomToolStripMenuItem.Size = New System.Drawing.Size(147, 22)
         Me.ZoomToolStripMenuItem.Text = "Zoom"
         '
-        'QuitToolStripMenuItem1
+        'QuitToolStripMenuItem
         '
-        Me.QuitToolStripMenuItem1.Name = "QuitToolStripMenuItem1"
-        Me.QuitToolStripMenuItem1.Size = New System.Drawing.Size(42, 20)
-        Me.QuitToolStripMenuItem1.Text = "Quit"
+        Me.QuitToolStripMenuItem.Name = "QuitToolStripMenuItem"
+        Me.QuitToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
+        Me.QuitToolStripMenuItem.Text = "Quit"
         '
         'FrmMainScreen
         '
@@ -256,8 +256,8 @@ Partial Class FrmMainScreen
     Friend WithEvents AOTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AOTOnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AOTOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents QuitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NormalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StretchImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutoSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

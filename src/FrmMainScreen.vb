@@ -58,7 +58,7 @@ Public Class FrmMainScreen
         Me.TopMost = False
     End Sub
 
-    Private Sub QuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuitToolStripMenuItem.Click
+    Private Sub ImageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImageToolStripMenuItem.Click
 
     End Sub
 
@@ -85,7 +85,7 @@ Public Class FrmMainScreen
     ''' <summary>
     ''' End stops the process at once, without form closing events.
     ''' </summary>
-    Private Sub QuitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles QuitToolStripMenuItem1.Click
+    Private Sub QuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuitToolStripMenuItem.Click
         End
     End Sub
 End Class

@@ -51,7 +51,7 @@ Public Class MainScreenTests
 
     <Fact>
     Public Sub QuitEndsTheProgram()
-        Dim quit = Main.QuitToolStripMenuItem1.Bounds
+        Dim quit = Main.QuitToolStripMenuItem.Bounds
         Main.Hide()
         Pump(100)
         Using program = StartExe()
