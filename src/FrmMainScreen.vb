@@ -45,9 +45,9 @@ Public Class FrmMainScreen
     Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
         PictureBox1.Image = Nothing
         FrmCaptureWindow.Hide()
-        ' These match MinimumSize, so the form shrinks to its smallest allowed size.
-        Me.Height = 310
-        Me.Width = 350
+        ' The form shrinks to its smallest allowed size.
+        Me.Height = MinimumSize.Height
+        Me.Width = MinimumSize.Width
     End Sub
 
     Private Sub AOTOnToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AOTOnToolStripMenuItem.Click
